@@ -1,0 +1,33 @@
+Namespace My.Resources
+
+    ''' <summary>
+    ''' The images of My Project/Resources.resx.
+    ''' </summary>
+    Friend Module Resources
+
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If resourceMan Is Nothing Then
+                    resourceMan = New Global.System.Resources.ResourceManager("BRITEREL.Resources", GetType(Resources).Assembly)
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        Friend ReadOnly Property Cancel() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("Cancel"), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property print() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("print"), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+    End Module
+
+End Namespace
