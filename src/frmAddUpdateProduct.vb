@@ -163,8 +163,14 @@ Public Class frmAddUpdateProduct
 
         PrintPreviewDialog1.ShowDialog()
 
-        ' Mono's print preview has no working print button, so the review is sent to the printer here.
-        If MsgBox("Print this review?", vbQuestion + vbYesNo, Me.Text) = MsgBoxResult.Yes Then PrintDocument1.Print()
+        ' Mono's print preview has no working print button and leaves its preview controller on the
+        ' document, so the review is sent to the printer here with a standard controller.
+        If MsgBox("Print this review?", vbQuestion + vbYesNo, Me.Text) = MsgBoxResult.Yes Then
+
+            PrintDocument1.PrintController = New Printing.StandardPrintController
+            PrintDocument1.Print()
+
+        End If
 
     End Sub
 
