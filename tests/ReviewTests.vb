@@ -57,9 +57,9 @@ Public Class ReviewTests
     ''' <summary>Three reviews in two test departments, signed in as a Standard user of Test Sales.</summary>
     Private Shared Sub Reviews(forms As BRITEREL.My.MyProject.MyForms)
 
-        Sql("DELETE FROM review WHERE rdepartment LIKE 'Test %'")
+        Sql("DELETE FROM review WHERE rdepartment LIKE @p0", "Test %")
         For Each r In {"Joan Test|Test Sales", "Abe Test|Test Sales", "John Test|Test Finance"}
-            Sql("INSERT INTO review VALUES (NULL, 'T1', @p0, @p1, '2026-01-02', 'Annual'" & String.Concat(Enumerable.Repeat(", 3", 20)) & ", 'tester')", r.Split("|"c))
+            Sql("INSERT INTO review VALUES (NULL, @p0, @p1, @p2, @p3, @p4" & String.Concat(Enumerable.Repeat(", @p5", 20)) & ", @p6)", "T1", r.Split("|"c)(0), r.Split("|"c)(1), New Date(2026, 1, 2), "Annual", 3, "tester")
         Next
         forms.frmMain.lblUser.Text = "tester"
         forms.frmMain.lblUserType.Text = "Standard"
@@ -70,7 +70,7 @@ Public Class ReviewTests
     <Fact>
     Sub SignInKeepsUserTypeDepartmentAndName()
 
-        Sql("REPLACE INTO users VALUES ('tester', 'Secret1', 'Standard', 'Test Sales')")
+        Sql("REPLACE INTO users VALUES (@p0, @p1, @p2, @p3)", "tester", "Secret1", "Standard", "Test Sales")
         Run(Sub(forms)
                 WhenShown(Sub(login)
                               forms.frmLogin.txtUsername.Text = "tester"
@@ -86,7 +86,7 @@ Public Class ReviewTests
     <Fact>
     Sub SignInRefusesEmptyFieldAndWrongPassword()
 
-        Sql("REPLACE INTO users VALUES ('tester', 'Secret1', 'Standard', 'Test Sales')")
+        Sql("REPLACE INTO users VALUES (@p0, @p1, @p2, @p3)", "tester", "Secret1", "Standard", "Test Sales")
         Run(Sub(forms)
                 forms.frmLogin.Show()
                 For Each password In {"", "secret1"}
@@ -139,6 +139,108 @@ Public Class ReviewTests
                               End Sub)
                     forms.frmProduct.ToolStripButton2.PerformClick()
                     Assert.Equal(parts(2).Split(","c), Names(view))
+                Next
+            End Sub)
+
+    End Sub
+
+    <Fact>
+    Sub NewRefusesEmptyFieldThenSavesReviewWithCapturer()
+
+        Run(Sub(forms)
+                Reviews(forms)
+                forms.frmProduct.Show()
+                Dim d = forms.frmAddUpdateProduct
+                Dim refusal As String = Nothing
+                WhenShown(Sub(dialog)
+                              d.txtEmpID.Text = "T9"
+                              d.txtEmpName.Text = "Zed Test"
+                              d.txtDepartment.Text = "Test Sales"
+                              d.txtPhase.Text = "Annual"
+                              Dim ratings = d.Controls.OfType(Of ComboBox).ToArray
+                              For i As Integer = 0 To 18 : ratings(i).SelectedIndex = i Mod 5 : Next
+                              WhenShown(Sub(box)
+                                            refusal = box.Text
+                                            box.Close()
+                                        End Sub)
+                              d.btnSave.PerformClick()
+                              ratings(19).SelectedIndex = 4
+                              d.btnSave.PerformClick()
+                          End Sub)
+                forms.frmProduct.ToolStripButton4.PerformClick()
+                Assert.Equal("New Review", refusal)
+                Dim saved = forms.frmProduct.ListView1.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(2).Text = "Zed Test")
+                Assert.Equal("12345123451234512345tester", String.Concat(saved.SubItems.Cast(Of ListViewItem.ListViewSubItem).Skip(6).Select(Function(c) c.Text)))
+            End Sub)
+
+    End Sub
+
+    <Fact>
+    Sub UpdateChangesFocusedReview()
+
+        Run(Sub(forms)
+                Reviews(forms)
+                forms.frmProduct.Show()
+                Dim view = forms.frmProduct.ListView1
+                view.Items(1).Focused = True
+                Dim shown As String = Nothing
+                WhenShown(Sub(dialog)
+                              shown = forms.frmAddUpdateProduct.txtEmpName.Text
+                              forms.frmAddUpdateProduct.txtEmpName.Text = "Joanna Test"
+                              forms.frmAddUpdateProduct.btnSave.PerformClick()
+                          End Sub)
+                forms.frmProduct.ToolStripButton3.PerformClick()
+                Assert.Equal("Joan Test", shown)
+                Assert.Equal({"Abe Test", "Joanna Test"}, Names(view))
+            End Sub)
+
+    End Sub
+
+    <Fact>
+    Sub PrintDrawsFocusedReviewReadOnlyOnOnePage()
+
+        Run(Sub(forms)
+                Reviews(forms)
+                forms.frmProduct.Show()
+                forms.frmProduct.ListView1.Items(0).Focused = True
+                Dim d = forms.frmAddUpdateProduct
+                Dim pages() As Printing.PreviewPageInfo = Nothing
+                WhenShown(Sub(dialog)
+                              Dim preview As New Printing.PreviewPrintController
+                              d.PrintDocument1.PrintController = preview
+                              d.PrintDocument1.Print()
+                              pages = preview.GetPreviewPageInfo
+                              d.Close()
+                          End Sub)
+                forms.frmProduct.ToolStripButton5.PerformClick()
+                Assert.Equal({"Abe Test", "False"}, {d.txtEmpName.Text, d.txtEmpName.Enabled.ToString})
+                Dim page As New Bitmap(Assert.Single(pages).Image)
+                Dim ink As Integer = 0
+                For y As Integer = 0 To page.Height - 1 Step 2
+                    For x As Integer = 0 To page.Width - 1 Step 2
+                        If page.GetPixel(x, y).GetBrightness < 0.5 Then ink += 1
+                    Next
+                Next
+                Assert.InRange(ink, 500, page.Width * page.Height \ 20)
+            End Sub)
+
+    End Sub
+
+    <Fact>
+    Sub UpdateAndPrintOnEmptyListAskForRecord()
+
+        Run(Sub(forms)
+                Reviews(forms)
+                forms.frmMain.lblDepart.Text = "Test None"
+                forms.frmProduct.Show()
+                For Each button In {forms.frmProduct.ToolStripButton3, forms.frmProduct.ToolStripButton5}
+                    Dim message As String = Nothing
+                    WhenShown(Sub(box)
+                                  message = box.Text
+                                  box.Close()
+                              End Sub)
+                    button.PerformClick()
+                    Assert.Equal(button.Text.Substring(1), message)
                 Next
             End Sub)
 
