@@ -229,8 +229,8 @@ Public Class frmProduct
 
             Try
 
-                ' FocusedItem is Nothing when no row has focus. The exception raised here ends the
-                ' click silently, without opening the dialog.
+                ' FocusedItem is Nothing when no row has focus. The exception raised here is shown
+                ' in a message, and the dialog does not open.
                 If ListView1.FocusedItem.Text = "" Then
 
                 Else
@@ -244,6 +244,8 @@ Public Class frmProduct
                 End If
 
             Catch ex As Exception
+
+                MsgBox(ex.ToString)
 
             End Try
 
