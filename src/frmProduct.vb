@@ -17,7 +17,7 @@ Public Class frmProduct
 
             ' With UseItemStyleForSubItems set, the row colour also covers all 27 subitem cells.
             ListView1.Items(c).UseItemStyleForSubItems = True
-            ListView1.Items(c).BackColor() = Color.LightSteelBlue
+            ListView1.Items(c).BackColor = Color.LightSteelBlue
 
         Next
 
@@ -65,7 +65,7 @@ Public Class frmProduct
                 ' number, employee ID, name, department, date, phase, questions 1 to 20, then
                 ' capturer. Each query column is read by name, so reordering the SELECT is fine,
                 ' but reordering these lines shifts the grid columns.
-                lvItem = New ListViewItem((dr("reviewid")).ToString)
+                lvItem = New ListViewItem(dr("reviewid").ToString)
                 lvItem.SubItems.Add(dr("remployeeid"))
                 lvItem.SubItems.Add(dr("reviewempname"))
                 lvItem.SubItems.Add(dr("rdepartment"))
@@ -144,7 +144,7 @@ Public Class frmProduct
 
             Do While dr.Read
 
-                lvItem = New ListViewItem((dr("reviewid")).ToString)
+                lvItem = New ListViewItem(dr("reviewid").ToString)
                 lvItem.SubItems.Add(dr("remployeeid"))
                 lvItem.SubItems.Add(dr("reviewempname"))
                 lvItem.SubItems.Add(dr("rdepartment"))
